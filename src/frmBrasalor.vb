@@ -288,7 +288,7 @@ Public Class frmBrasalor
         objVal = objVal.Replace("ോ", "ോ") '0D4B(TWO PARTS)- 0D47 0D3E - ee + AA - malayalam
         objVal = objVal.Replace("ൌ", "ൗ") '0D4C(TWO PARTS)- 0D46 0D4C - e + AU -malayalam
 
-        Dim tokens() As String = objVal.Split(" ")
+        Dim tokens() As String = objVal.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
         Dim token As String
         Dim re As Regex
         Dim index As Integer
@@ -296,25 +296,17 @@ Public Class frmBrasalor
         For index = 0 To tokens.Length - 1
             re = New Regex(pattern)
             token = tokens(index)
-            ' Each TrimEnd strips only its own character while it is last, so the order matters,
-            ' e.g. a zero width space followed by a ZWNJ loses the ZWNJ but keeps the space.
-            token = token.TrimEnd(ChrW(&H200B))
-            token = token.TrimEnd(ChrW(&H200C)) 'ZWNJ
-            token = token.TrimEnd(ChrW(&H200D)) 'ZWJ
-            token = token.TrimEnd(ChrW(&H2010))
-            token = token.TrimEnd(ChrW(&H2011))
-            token = token.TrimEnd(ChrW(&H2007))
-            token = token.TrimEnd(ChrW(&H2008))
-            token = token.TrimEnd(ChrW(&H2009))
-            token = token.TrimEnd(ChrW(&H200A))
+            ' Strips any trailing run of these characters (zero width space, ZWNJ, ZWJ, hyphens and
+            ' narrow spaces), whatever their order.
+            token = token.TrimEnd(ChrW(&H200B), ChrW(&H200C), ChrW(&H200D), ChrW(&H2010), ChrW(&H2011), ChrW(&H2007), ChrW(&H2008), ChrW(&H2009), ChrW(&H200A))
 
 
             Try
                 ' This one semaphore guards alTypes, tokenCounter, WastedTokens, previousTypeCount
                 ' and dtTypeToken together, so all workers take turns through this block.
                 semaphoreALTypes.WaitOne()
-                ' A token with any character outside the chosen block is counted as a token but
-                ' never as a type, because the jump skips only the type lookup.
+                ' A token with any character outside the chosen block is counted only in
+                ' WastedTokens: the jump skips the type lookup, the token count and the interval row.
                 If re.IsMatch(token) Then
 
                     WastedTokens += 1
@@ -327,7 +319,6 @@ Public Class frmBrasalor
                 If findex = -1 Then 'not found in alTypes - New Type
                     alTypes.Add(token)
                 End If
-dontincrementtoken:
                 tokenCounter += 1
                 ' Difference is the new types since the last row, and Variation is that as a
                 ' percentage of Interval, e.g. 2500 new types in 100000 tokens gives 2.5.
@@ -348,6 +339,7 @@ dontincrementtoken:
                         dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(3) = Math.Round((dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(2) / Interval) * 100, 2) 'reduction
                     End If
                 End If
+dontincrementtoken:
             Finally
                 semaphoreALTypes.Release()
             End Try

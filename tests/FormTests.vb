@@ -104,6 +104,16 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub SingleFile_CountsOnlyWordsOfTheScript()
+        ' Punctuation, a numeral, a Latin word and a trailing zero width space with a ZWNJ.
+        Dim file As String = Write("mixed.txt", "राम सीता, राम। घर १२ घर hello पानी राम" & ChrW(&H200B) & ChrW(&H200C))
+
+        Calculate("Devanagari", 100, file)
+
+        Assert.Equal({"7/4/4/100"}, GridRows())
+    End Sub
+
+    <Fact>
     Public Sub InputChecks_StopBeforeAnyCount()
         Write("c.csv", Words(0))
 
