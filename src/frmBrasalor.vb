@@ -35,6 +35,8 @@ Public Class frmBrasalor
 
 
     Private Sub cmdBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
+        ' A click during a run is ignored, so the running workers keep their lists.
+        If bgw.IsBusy Then Exit Sub
 
         If cboScriptBlock.Text.Length = 0 Then
             MsgBox("Select Script of the Corpus", MsgBoxStyle.Critical)
@@ -174,8 +176,13 @@ Public Class frmBrasalor
         Dim startIndex As Integer = CInt(args(1))
 
         ' Process every 100th file, starting from startIndex
+        ' A file that cannot be opened or read is skipped and not counted in FCount.
         For i As Integer = startIndex To filelist.Length - 1 Step 100
-            ProcessFile(filelist(i))
+            Try
+                ProcessFile(filelist(i))
+            Catch ex As IOException
+            Catch ex As UnauthorizedAccessException
+            End Try
         Next
 
         ' Signal that this thread has completed its work
@@ -569,12 +576,12 @@ dontincrementtoken:
     End Sub
 
     ''' <summary>
-    ''' The grid is bound only once, after the final status text, so it never shows a half-filled
-    ''' table while workers are still adding rows.
+    ''' The grid is bound to a copy of the table after the final status text, so it never shows a
+    ''' half-filled table and the workers of a later run never change a bound table.
     ''' </summary>
     Private Sub lblStatus_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblStatus.TextChanged
         If lblStatus.Text.EndsWith("Completed") Then
-            dgv.DataSource = dtTypeToken
+            dgv.DataSource = dtTypeToken.Copy()
         End If
     End Sub
 #End Region

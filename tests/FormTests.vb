@@ -63,9 +63,9 @@ Public Class FormTests
     End Function
 
     ''' <summary>Waits for "Completed" and returns the grid's rows as "tokens/types/difference/variation".</summary>
-    Private Function GridRows() As String()
+    Private Function GridRows(Optional previousStatus As String = Nothing) As String()
         Dim deadline As Date = Now.AddSeconds(60)
-        Do Until Find(Of Label)("lblStatus").Text.EndsWith("Completed") OrElse Now > deadline
+        Do Until Find(Of Label)("lblStatus").Text.EndsWith("Completed") AndAlso Find(Of Label)("lblStatus").Text <> previousStatus OrElse Now > deadline
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
@@ -86,11 +86,13 @@ Public Class FormTests
         Write("a.txt", String.Join(" ", Words.Take(4)))
         Write("sub/b.xml", "<Doc><head>" & Words(100) & "</head><text><p>" & String.Join(" ", Words.Skip(2).Take(4)) & "</p></text></Doc>")
         Write("c.csv", Words(101))
+        ' A file that another program holds open is left out, and the run still completes.
+        Using locked As New FileStream(Write("locked.txt", Words(102)), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Assert.Empty(Calculate("Devanagari", 100000))
 
-        Assert.Empty(Calculate("Devanagari", 100000))
-
-        Assert.Equal({"8/6/6/100"}, GridRows())
-        Assert.Contains("Files Completed: 2/2", Find(Of Label)("lblStatus").Text)
+            Assert.Equal({"8/6/6/100"}, GridRows())
+        End Using
+        Assert.Contains("Files Completed: 2/3", Find(Of Label)("lblStatus").Text)
     End Sub
 
     <Fact>
@@ -101,6 +103,29 @@ Public Class FormTests
 
         Assert.Equal({"100/100/100/100", "200/150/50/50", "250/150/0/0"}, GridRows())
         Assert.Contains("Files Completed: 1/1", Find(Of Label)("lblStatus").Text)
+    End Sub
+
+    <Fact>
+    Public Sub SingleFile_SecondRunIsShownWhole_AndACalculateDuringARunIsIgnored()
+        Dim file As String = Write("one.txt", String.Join(vbLf, Words.Concat(Words.Take(100))))
+        Calculate("Devanagari", 100, file)
+        GridRows()
+        Dim firstStatus As String = Find(Of Label)("lblStatus").Text
+
+        ' Holding the workers' lock keeps the second run in progress while Calculate is pressed again.
+        Dim workersLock As Threading.Semaphore = CType(form.GetType().GetField("semaphoreALTypes", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Threading.Semaphore)
+        workersLock.WaitOne()
+        Try
+            Calculate("Devanagari", 100, Write("two.txt", String.Join(" ", Words)))
+            Assert.Empty(Calculate("Devanagari", 100, file))
+        Finally
+            workersLock.Release()
+        End Try
+        ' The workers add rows while this thread sleeps; the grid still shows the finished run.
+        Threading.Thread.Sleep(500)
+        Assert.Equal(3, Find(Of DataGridView)("dgv").Rows.Count)
+
+        Assert.Equal({"100/100/100/100", "150/150/50/100"}, GridRows(firstStatus))
     End Sub
 
     <Fact>
