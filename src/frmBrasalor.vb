@@ -200,9 +200,10 @@ Public Class frmBrasalor
     Public Sub ProcessFile(ByVal fp As String)
 
         ' The whole file is held in memory as one string.
-        Dim objStream As StreamReader = File.OpenText(fp)
-
-        Dim objVal As String = objStream.ReadToEnd()
+        Dim objVal As String
+        Using objStream As StreamReader = File.OpenText(fp)
+            objVal = objStream.ReadToEnd()
+        End Using
         objVal = objVal.Trim()
 
         ' If the file is an XML file, remove unwanted tags
@@ -392,22 +393,25 @@ dontincrementtoken:
 
         ' Final row for the tokens after the last full interval; its Variation divides by the
         ' tokens since the previous row, e.g. 250000 tokens with Interval 100000 divides by 50000.
-        dtTypeToken.Rows.Add()
-        dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(0) = tokenCounter
-        dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(1) = alTypes.Count
+        ' There is no such row when the last interval row already holds every token.
+        If dtTypeToken.Rows.Count = 0 OrElse tokenCounter Mod Interval <> 0 Then
+            dtTypeToken.Rows.Add()
+            dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(0) = tokenCounter
+            dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(1) = alTypes.Count
 
-        If dtTypeToken.Rows.Count = 1 Then
-            dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(2) = alTypes.Count ''number of new Types
-        Else
-            dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(2) = alTypes.Count - previousTypeCount ''number of new Types
-        End If
+            If dtTypeToken.Rows.Count = 1 Then
+                dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(2) = alTypes.Count ''number of new Types
+            Else
+                dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(2) = alTypes.Count - previousTypeCount ''number of new Types
+            End If
 
-        previousTypeCount = alTypes.Count 'reset previous Type Count - Interval simulation
-        If dtTypeToken.Rows.Count = 1 Then
-            dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(3) = 100 'infinity
-        Else
-            dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(3) = Math.Round(((dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(2)) / (tokenCounter - dtTypeToken.Rows(dtTypeToken.Rows.Count - 2).Item(0))) * 100, 2) 'reduction
+            previousTypeCount = alTypes.Count 'reset previous Type Count - Interval simulation
+            If dtTypeToken.Rows.Count = 1 Then
+                dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(3) = 100 'infinity
+            Else
+                dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(3) = Math.Round(((dtTypeToken.Rows(dtTypeToken.Rows.Count - 1).Item(2)) / (tokenCounter - dtTypeToken.Rows(dtTypeToken.Rows.Count - 2).Item(0))) * 100, 2) 'reduction
 
+            End If
         End If
         ' The text must end with "Completed" here and nowhere else, since lblStatus_TextChanged
         ' binds the grid on that ending.
