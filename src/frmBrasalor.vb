@@ -105,12 +105,12 @@ Public Class frmBrasalor
 
                 ' Text files come first in the list, then XML files.
                 txtfilelist = Directory.GetFiles(systemFolderPath, "*.txt", SearchOption.AllDirectories)
-                Dim Lists() As String = Directory.GetFiles(systemFolderPath, "*.xml", SearchOption.AllDirectories)
-                Dim totalcount As Integer = txtfilelist.Length + Lists.Length
+                Dim xmlfilelist() As String = Directory.GetFiles(systemFolderPath, "*.xml", SearchOption.AllDirectories)
+                Dim totalcount As Integer = txtfilelist.Length + xmlfilelist.Length
                 'for restoring the original array elements
                 Array.Resize(txtfilelist, totalcount)
-                For i As Integer = 0 To Lists.Length - 1
-                    txtfilelist(txtfilelist.Length - Lists.Length + i) = Lists(i)
+                For i As Integer = 0 To xmlfilelist.Length - 1
+                    txtfilelist(txtfilelist.Length - xmlfilelist.Length + i) = xmlfilelist(i)
                 Next
                 ' Both searches found nothing, so there is no work to start.
                 If txtfilelist.Length = 0 Then
@@ -207,7 +207,7 @@ Public Class frmBrasalor
         objVal = objVal.Trim()
 
         ' If the file is an XML file, remove unwanted tags
-        If fp.ToString.ToLower.EndsWith(".xml") Then
+        If fp.ToLower.EndsWith(".xml") Then
             ' Text before the first paragraph tag is dropped, and only the listed tags become
             ' spaces; any other markup is left as text.
             Dim paragraphStart As Integer = objVal.IndexOf("<p>")
